@@ -11,7 +11,7 @@ Public Class Form1
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        MsgBox("This calculator is only creating a best estimate, the results have NO LEGAL standing.", MsgBoxStyle.OK, "Welcome")
+        MsgBox("This calculator is only creating a best estimate, the results have NO LEGAL standing.", MsgBoxStyle.OkOnly, "Welcome")
         Call load_combos()
 
     End Sub
@@ -46,7 +46,7 @@ Public Class Form1
         Dim BACMULT As Double
         ' All six combos must have a selection before any conversion runs.
         If ((ComboGender.SelectedItem = Nothing) Or (ComboLBS.SelectedItem = Nothing) Or (ComboSize.SelectedItem = Nothing) Or (ComboAlc.SelectedItem = Nothing) Or (ComboDrinks.SelectedItem = Nothing) Or (ComboHours.SelectedItem = Nothing)) Then
-            MsgBox("Please Fill In All Fields Before Continuing.", MsgBoxStyle.OK, "Error")
+            MsgBox("Please Fill In All Fields Before Continuing.", MsgBoxStyle.OkOnly, "Error")
         Else
             ' TrackBar2 only runs from 1 to 3, so every position sets BACMULT.
             Select Case Me.TrackBar2.Value
@@ -86,7 +86,7 @@ Public Class Form1
             DRKLO = X * 100 * ComboSize.SelectedItem
             BAC = DRKLO * W2
             BACFOR = BAC - TOTMET
-            MsgBox("Your BAC is " & Math.Round(BACFOR, 4).ToString, MsgBoxStyle.OK, "Your BAC")
+            MsgBox("Your BAC is " & Math.Round(BACFOR, 4).ToString, MsgBoxStyle.OkOnly, "Your BAC")
             ' TrackBar1 runs from 0 to 12, so 100 times the BAC is rounded onto it. A BAC of 0.12
             ' or more pins the gauge at 12.
             If ((100 * (BACFOR) < 12) And (100 * (BACFOR) > 0)) Then
