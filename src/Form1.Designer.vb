@@ -17,6 +17,7 @@ Partial Class Form1
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents TrackBar2 As System.Windows.Forms.TrackBar
     Friend WithEvents MainMenu1 As System.Windows.Forms.MainMenu
+    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents ComboHours As System.Windows.Forms.ComboBox
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
@@ -34,6 +35,7 @@ Partial Class Form1
     'Do not modify it using the code editor.
 	Private Sub InitializeComponent()
 		Me.MainMenu1 = New System.Windows.Forms.MainMenu
+		Me.MenuItem1 = New System.Windows.Forms.MenuItem
 		Me.ComboGender = New System.Windows.Forms.ComboBox
 		Me.Label1 = New System.Windows.Forms.Label
 		Me.Label2 = New System.Windows.Forms.Label
@@ -55,6 +57,8 @@ Partial Class Form1
 		Me.Label5 = New System.Windows.Forms.Label
 		Me.Button1 = New System.Windows.Forms.Button
 		Me.Label6 = New System.Windows.Forms.Label
+		Me.MainMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem1})
+		Me.MenuItem1.Text = "How Many Can I Have"
 		Me.ComboGender.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular)
 		Me.ComboGender.Location = New System.Drawing.Point(168, 4)
 		Me.ComboGender.Size = New System.Drawing.Size(60, 21)

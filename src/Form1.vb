@@ -97,4 +97,10 @@ Public Class Form1
         End If
     End Sub
 
+    'Menu Click Event, opens the How Many Can I Have window
+    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
+        Dim HowMany As New Form2
+        HowMany.Show()
+    End Sub
+
 End Class
