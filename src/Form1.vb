@@ -86,10 +86,12 @@ Public Class Form1
             DRKLO = X * 100 * ComboSize.SelectedItem
             BAC = DRKLO * W2
             BACFOR = BAC - TOTMET
+            ' When more is burned off than was drunk, the BAC is 0.
+            If BACFOR < 0 Then BACFOR = 0
             MsgBox("Your BAC is " & Math.Round(BACFOR, 4).ToString, MsgBoxStyle.OkOnly, "Your BAC")
             ' TrackBar1 runs from 0 to 12, so 100 times the BAC is rounded onto it. A BAC of 0.12
             ' or more pins the gauge at 12.
-            If ((100 * (BACFOR) < 12) And (100 * (BACFOR) > 0)) Then
+            If ((100 * (BACFOR) < 12) And (100 * (BACFOR) >= 0)) Then
                 TrackBar1.Value = Math.Round(100 * (BACFOR), 0)
             Else
                 TrackBar1.Value = 12

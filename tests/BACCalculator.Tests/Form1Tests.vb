@@ -47,12 +47,14 @@ Public Class Form1Tests
         Assert.Equal(0, gauge)
     End Sub
 
-    ' The slider's three hourly rates, the factor for any choice but Male, and the gauge pinned at 12.
+    ' The slider's three hourly rates, the factor for any choice but Male, the gauge pinned at 12, and
+    ' a BAC of 0 with the gauge at 0 once more is burned off than was drunk.
     <Theory>
     <InlineData("Male", "4", 2, "0.0865", 9)>
     <InlineData("Male", "4", 3, "0.0825", 8)>
     <InlineData("Female", "4", 1, "0.1115", 11)>
     <InlineData("Male", "8", 1, "0.205", 12)>
+    <InlineData("Male", "1", 3, "0", 0)>
     Public Sub Calculate_Rules(ByVal gender As String, ByVal drinks As String, ByVal metabolism As Integer, ByVal bac As String, ByVal expectedGauge As Integer)
         Dim gauge As Integer
         Assert.Equal({"Your BAC: Your BAC is " & bac}, Calculate(gender, drinks, metabolism, gauge))
