@@ -36,8 +36,8 @@ Public Class Form2
             Me.ComboLBS.Items.Add(i)
         Next
 
-        For alerts = 0.01 To 0.4 Step 0.01
-            Me.ComboBAC.Items.Add(alerts)
+        For i = 1 To 40 Step 1
+            Me.ComboBAC.Items.Add(i / 100)
         Next
 
         'gender
