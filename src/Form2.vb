@@ -10,7 +10,7 @@ Public Class Form2
 
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        MsgBox("This calculator is only creating a best estimate, the results have NO LEGAL standing.", 0, _
+        MsgBox("This calculator is only creating a best estimate, the results have NO LEGAL standing.", MsgBoxStyle.OkOnly, _
         "Welcome")
 
         Call load_combos()
@@ -61,7 +61,7 @@ Public Class Form2
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         If ComboGender.SelectedItem = Nothing Or ComboLBS.SelectedItem = Nothing Or ComboSize.SelectedItem = Nothing Or ComboAlc.SelectedItem = Nothing Or ComboBAC.SelectedItem = Nothing Or ComboHours.SelectedItem = Nothing Then
-            MsgBox("Please Fill In All Fields Before Continuing.", 0, "Error")
+            MsgBox("Please Fill In All Fields Before Continuing.", MsgBoxStyle.OkOnly, "Error")
             Exit Sub
         End If
 
@@ -114,7 +114,7 @@ Public Class Form2
         ' 12 oz drinks at 5%, a 0.08 target, 2 hours and metabolism 1 gets (0.08 + 0.024) /
         ' (0.0477 * 12 * 0.05) = 3.63. ComboAlc starts at 2, so the divisor is never zero.
         timelimit = (numdrinks2 / (standard * (Me.ComboAlc.SelectedItem / 100)))
-        MsgBox("Drinks you can have : " & System.Math.Round(timelimit, 2).ToString, 0, "# of Drinks")
+        MsgBox("Drinks you can have : " & System.Math.Round(timelimit, 2).ToString, MsgBoxStyle.OkOnly, "# of Drinks")
 
     End Sub
 End Class
