@@ -29,7 +29,7 @@ Public Class Form2
 
 
         Dim i As Integer
-        Dim alerts As Double
+        Dim amount As Double
 
         'lbs
         For i = 100 To 350 Step 5
@@ -44,12 +44,12 @@ Public Class Form2
         Me.ComboGender.Items.Add("Male")
         Me.ComboGender.Items.Add("Female")
 
-        For alerts = 1 To 20 Step 0.5
-            Me.ComboHours.Items.Add(alerts)
+        For amount = 1 To 20 Step 0.5
+            Me.ComboHours.Items.Add(amount)
         Next
 
-        For alerts = 2 To 100 Step 0.5
-            Me.ComboAlc.Items.Add(alerts)
+        For amount = 2 To 100 Step 0.5
+            Me.ComboAlc.Items.Add(amount)
         Next
 
         For i = 1 To 24 Step 1
@@ -82,17 +82,17 @@ Public Class Form2
 
 
         Dim BAC2, standard As Double
-        Dim gender, lbs, starttime, numdrinks As Double
-        Dim bodyweight_kilogram, volumeofbloodinbody_liter, totaloflsofalccco, totaloflsofalccco2 As Double
-        Dim percentalcohol, numdrinks2, timelimit As Double
+        Dim gender, lbs, metabolised, hours As Double
+        Dim bodyweight_kilogram, volumeofbloodinbody_liter, volumeofbloodinbody_milliliter, alcoholgrams_per_milliliter As Double
+        Dim percentalcohol, totalBAC, drinks As Double
 
         BAC2 = Me.ComboBAC.SelectedItem
         lbs = Me.ComboLBS.SelectedItem
-        numdrinks = Me.ComboHours.SelectedItem
+        hours = Me.ComboHours.SelectedItem
 
         ' ComboHours times the hourly rate is added to the target, so the result covers what is
         ' metabolised while drinking.
-        starttime = (numdrinks * met)
+        metabolised = (hours * met)
 
 
         ' Any selection other than "Male" uses the female factor.
@@ -103,18 +103,18 @@ Public Class Form2
 
         bodyweight_kilogram = lbs / 2.2046
         volumeofbloodinbody_liter = bodyweight_kilogram * gender
-        totaloflsofalccco = (volumeofbloodinbody_liter * 1000)
-        totaloflsofalccco2 = 23.36 / totaloflsofalccco
-        percentalcohol = totaloflsofalccco2 * 0.806
+        volumeofbloodinbody_milliliter = (volumeofbloodinbody_liter * 1000)
+        alcoholgrams_per_milliliter = 23.36 / volumeofbloodinbody_milliliter
+        percentalcohol = alcoholgrams_per_milliliter * 0.806
         standard = (percentalcohol * 100) * ComboSize.SelectedItem
 
-        numdrinks2 = (BAC2 + starttime)
+        totalBAC = (BAC2 + metabolised)
 
         ' Drinks = (target BAC + BAC burned off) / BAC per drink. For example, a 150 lb male with
         ' 12 oz drinks at 5%, a 0.08 target, 2 hours and metabolism 1 gets (0.08 + 0.024) /
         ' (0.0477 * 12 * 0.05) = 3.63. ComboAlc starts at 2, so the divisor is never zero.
-        timelimit = (numdrinks2 / (standard * (Me.ComboAlc.SelectedItem / 100)))
-        MsgBox("Drinks you can have : " & System.Math.Round(timelimit, 2).ToString, MsgBoxStyle.OkOnly, "# of Drinks")
+        drinks = (totalBAC / (standard * (Me.ComboAlc.SelectedItem / 100)))
+        MsgBox("Drinks you can have : " & System.Math.Round(drinks, 2).ToString, MsgBoxStyle.OkOnly, "# of Drinks")
 
     End Sub
 End Class
