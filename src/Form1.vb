@@ -59,13 +59,13 @@ Public Class Form1
 
             End Select
             Dim LBS As Double
-            Dim DRINKS, W2 As Double
+            Dim DRINKS, PUREDRINKS As Double
             LBS = CDbl(Me.ComboLBS.SelectedItem)
             DRINKS = CDbl(Me.ComboDrinks.SelectedItem)
-            Dim X, GV, WV, WVINK, WGT, GL, HR, DRKLO, TOTMET, BAC, BACFOR As Double
+            Dim BLOODGL, GV, WV, WVINK, WGT, GL, HR, DRKLO, TOTMET, BAC, BACFOR As Double
             ' This is the number of drinks times the alcohol fraction. For example, 4 drinks at 5%
             ' gives 0.2.
-            W2 = CDbl(DRINKS * (Me.ComboAlc.SelectedItem / 100))
+            PUREDRINKS = CDbl(DRINKS * (Me.ComboAlc.SelectedItem / 100))
             HR = CDbl(ComboHours.SelectedItem)
             ' The metabolism rate is subtracted once per hour. For example, 3 hours at 0.012
             ' removes 0.036.
@@ -82,9 +82,9 @@ Public Class Form1
             WVINK = WV * GV
             WGT = WVINK * 1000
             GL = 23.36 / WGT
-            X = GL * 0.806
-            DRKLO = X * 100 * ComboSize.SelectedItem
-            BAC = DRKLO * W2
+            BLOODGL = GL * 0.806
+            DRKLO = BLOODGL * 100 * ComboSize.SelectedItem
+            BAC = DRKLO * PUREDRINKS
             BACFOR = BAC - TOTMET
             ' When more is burned off than was drunk, the BAC is 0.
             If BACFOR < 0 Then BACFOR = 0
