@@ -91,7 +91,7 @@ Public Class Form1
             MsgBox("Your BAC is " & Math.Round(BACFOR, 4).ToString, MsgBoxStyle.OkOnly, "Your BAC")
             ' TrackBar1 runs from 0 to 12, so 100 times the BAC is rounded onto it. A BAC of 0.12
             ' or more pins the gauge at 12.
-            If ((100 * (BACFOR) < 12) And (100 * (BACFOR) >= 0)) Then
+            If (100 * (BACFOR) < 12) Then
                 TrackBar1.Value = Math.Round(100 * (BACFOR), 0)
             Else
                 TrackBar1.Value = 12
